@@ -12,6 +12,15 @@ Public Class AudioPost
         AddHandler CreateButton.Click, AddressOf CreateButton_Click
     End Sub
 
+    Private Sub CreateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.CreateButton.Text = "Creating..."
+        Me.CancelButton.Enabled = False
+        Me.CreateButton.Enabled = False
+        TumblrData = New TumblePower.tumblr
+        Dim async As New TumblePower.tumblr.apostAudio(AddressOf TumblrData.postAudio)
+        async.BeginInvoke(acct, URLTextBox.Text, DescriptionTextBox.Text, TagsTextBox.Text, PrivatePostCheckBox.Checked, AddressOf CallbackMethod, async)
+    End Sub
+
     ''' <summary>
     ''' May run on the thread that finished publishing; in that case it reposts itself with
     ''' BeginInvoke so the controls are only touched on the UI thread.

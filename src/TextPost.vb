@@ -8,6 +8,15 @@ Public Class TextPost
         acct = account
         AddHandler CreateButton.Click, AddressOf CreateButton_Click
     End Sub
+    Private Sub CreateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CreateButton.Text = "Creating..."
+        CancelButton.Enabled = False
+        CreateButton.Enabled = False
+        TumblrData = New TumblePower.tumblr
+        Dim msCaller As New TumblePower.tumblr.apostText(AddressOf TumblrData.postText)
+        msCaller.BeginInvoke(acct, TitleTextBox.Text, PostTextBox.Text, TagsTextBox.Text, PrivatePostCheckBox.Checked, AddressOf CallbackMethod, msCaller)
+    End Sub
+
     Private Sub CallbackMethod(ByVal ar As IAsyncResult)
 
         ' The async callback can arrive off the UI thread, so it re-enters itself on the form's
