@@ -121,6 +121,7 @@ Partial Class AudioPost
         '
         'DescriptionTextBox
         '
+        Me.DescriptionTextBox.ContextMenuStrip = Me.FormattingContextMenuStrip
         Me.DescriptionTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DescriptionTextBox.Location = New System.Drawing.Point(16, 84)
         Me.DescriptionTextBox.Multiline = True
