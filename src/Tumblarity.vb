@@ -8,16 +8,20 @@ Public Class Tumblarity
     Dim MyFollowersSCORE As Integer
     Dim MyReblogsSCORE As Integer
     ''' <summary>
-    ''' These initializers run once, at construction, while the SCORE fields are still 0. So the
-    ''' four totals start as 1, 3, 3 and 3.
+    ''' The points from each of the four counts, worked out by CalculateScore.
     ''' </summary>
-    Dim MyPostsLike As Integer = 1 + MyPostsLikeSCORE
-    Dim MyPostsReblog As Integer = 3 + MyPostsReblogSCORE
-    Dim MyFollowers As Integer = 3 + MyFollowersSCORE
-    Dim MyReblogs As Integer = 3 + MyReblogsSCORE
+    Dim MyPostsLike As Integer
+    Dim MyPostsReblog As Integer
+    Dim MyFollowers As Integer
+    Dim MyReblogs As Integer
     Private Sub CalculateScore()
-        ' With those starting values the sum is 1 + 3 + 3 + 3 = 10.
-        score = MyPostsLike + MyPostsReblog + MyFollowers + MyReblogs
+        ' 1 point for every like, 3 for every reblog, new follower and reblog of another's post,
+        ' on top of the 10 every user starts with.
+        MyPostsLike = 1 * MyPostsLikeSCORE
+        MyPostsReblog = 3 * MyPostsReblogSCORE
+        MyFollowers = 3 * MyFollowersSCORE
+        MyReblogs = 3 * MyReblogsSCORE
+        score = 10 + MyPostsLike + MyPostsReblog + MyFollowers + MyReblogs
         My.Settings.TumblarityScore = score
     End Sub
     Private Sub InfoLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLinkLabel.LinkClicked
