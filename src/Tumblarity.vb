@@ -24,7 +24,7 @@ Public Class Tumblarity
         score = 10 + MyPostsLike + MyPostsReblog + MyFollowers + MyReblogs
         My.Settings.TumblarityScore = score
     End Sub
-    Private Sub InfoLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLinkLabel.LinkClicked
+    Private Sub HelpLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLinkLabel.LinkClicked
         MessageBox.Show("How do we calculate your Tumblarity?" & vbLf & vbLf & _
         "• 1 point for every Like your post gets" & vbLf & _
         "• 3 points for every Reblog your post gets" & vbLf & _
