@@ -26,7 +26,7 @@ Partial Class Preferences
         Me.AlwaysOnTopCheckBox = New System.Windows.Forms.CheckBox()
         Me.AutomaticLogInCheckBox = New System.Windows.Forms.CheckBox()
         Me.MinimizeToTrayCheckBox = New System.Windows.Forms.CheckBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.AuthorizeTwitterButton = New System.Windows.Forms.Button()
         Me.SaveButton = New System.Windows.Forms.Button()
         Me.ResetButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
@@ -70,15 +70,15 @@ Partial Class Preferences
         Me.MinimizeToTrayCheckBox.Text = "Minimize To Tray"
         Me.MinimizeToTrayCheckBox.UseVisualStyleBackColor = False
         '
-        'Button1
+        'AuthorizeTwitterButton
         '
-        Me.Button1.Enabled = False
-        Me.Button1.Location = New System.Drawing.Point(12, 102)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(149, 23)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "Authroize Twitter"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.AuthorizeTwitterButton.Enabled = False
+        Me.AuthorizeTwitterButton.Location = New System.Drawing.Point(12, 102)
+        Me.AuthorizeTwitterButton.Name = "AuthorizeTwitterButton"
+        Me.AuthorizeTwitterButton.Size = New System.Drawing.Size(149, 23)
+        Me.AuthorizeTwitterButton.TabIndex = 3
+        Me.AuthorizeTwitterButton.Text = "Authroize Twitter"
+        Me.AuthorizeTwitterButton.UseVisualStyleBackColor = True
         '
         'SaveButton
         '
@@ -110,7 +110,7 @@ Partial Class Preferences
         Me.ClientSize = New System.Drawing.Size(169, 194)
         Me.Controls.Add(Me.ResetButton)
         Me.Controls.Add(Me.SaveButton)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.AuthorizeTwitterButton)
         Me.Controls.Add(Me.MinimizeToTrayCheckBox)
         Me.Controls.Add(Me.AutomaticLogInCheckBox)
         Me.Controls.Add(Me.AlwaysOnTopCheckBox)
@@ -132,7 +132,7 @@ Partial Class Preferences
     Friend WithEvents AlwaysOnTopCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AutomaticLogInCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents MinimizeToTrayCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents AuthorizeTwitterButton As System.Windows.Forms.Button
     Friend WithEvents SaveButton As System.Windows.Forms.Button
     Friend WithEvents ResetButton As System.Windows.Forms.Button
 End Class
