@@ -60,18 +60,18 @@ Public Class AudioPost
 
 
     ''' <summary>
-    ''' The closing tag goes in first at s + l so s still marks the selection start. E.g. "abc def"
-    ''' with "def" selected (s=4, l=3) becomes "abc &lt;b&gt;def&lt;/b&gt;". With nothing selected
-    ''' an empty pair lands at the caret.
+    ''' The closing tag goes in first at start + selectLength so start still marks the selection.
+    ''' E.g. "abc def" with "def" selected (start 4, length 3) becomes "abc &lt;b&gt;def&lt;/b&gt;".
+    ''' With nothing selected an empty pair lands at the caret.
     ''' </summary>
     Private Sub BoldToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoldToolStripMenuItem.Click
         Dim tagOpen As String = "<b>"
         Dim tagClose As String = "</b>"
-        Dim s, l As Integer
-        s = DescriptionTextBox.SelectionStart
-        l = DescriptionTextBox.SelectionLength
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s + l, tagClose)
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s, tagOpen)
+        Dim start, selectLength As Integer
+        start = DescriptionTextBox.SelectionStart
+        selectLength = DescriptionTextBox.SelectionLength
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start + selectLength, tagClose)
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start, tagOpen)
     End Sub
 
     ''' <summary>
@@ -80,11 +80,11 @@ Public Class AudioPost
     Private Sub ItalicToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItalicToolStripMenuItem.Click
         Dim tagOpen As String = "<i>"
         Dim tagClose As String = "</i>"
-        Dim s, l As Integer
-        s = DescriptionTextBox.SelectionStart
-        l = DescriptionTextBox.SelectionLength
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s + l, tagClose)
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s, tagOpen)
+        Dim start, selectLength As Integer
+        start = DescriptionTextBox.SelectionStart
+        selectLength = DescriptionTextBox.SelectionLength
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start + selectLength, tagClose)
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start, tagOpen)
     End Sub
 
     ''' <summary>
@@ -93,11 +93,11 @@ Public Class AudioPost
     Private Sub StrikeoutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StrikeoutToolStripMenuItem.Click
         Dim tagOpen As String = "<strike>"
         Dim tagClose As String = "</strike>"
-        Dim s, l As Integer
-        s = DescriptionTextBox.SelectionStart
-        l = DescriptionTextBox.SelectionLength
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s + l, tagClose)
-        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(s, tagOpen)
+        Dim start, selectLength As Integer
+        start = DescriptionTextBox.SelectionStart
+        selectLength = DescriptionTextBox.SelectionLength
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start + selectLength, tagClose)
+        DescriptionTextBox.Text = DescriptionTextBox.Text.Insert(start, tagOpen)
     End Sub
 
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
